@@ -26,9 +26,9 @@ Partial Class Reports
         Dim ReportDataSource4 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource
         Dim Reports1 As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Reports))
         Me.AWEmployeesBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.AdventureWorksDataset = New ReportSmartClient.AdventureWorksDataset
+        Me.AdventureWorksDataset = New ReportSmartClient1.AdventureWorksDataset
         Me.NWEmployeesBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.NorthwindDataSet = New ReportSmartClient.NorthwindDataSet
+        Me.NorthwindDataSet = New ReportSmartClient1.NorthwindDataSet
         Me.NWOrders1997BindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.tabReports = New System.Windows.Forms.TabControl
         Me.pagAWEmployees = New System.Windows.Forms.TabPage
@@ -41,12 +41,12 @@ Partial Class Reports
         Me.rvNWOrders1997Local = New Microsoft.Reporting.WinForms.ReportViewer
         Me.pagNWOrders1997Category = New System.Windows.Forms.TabPage
         Me.rvNWOrders1997Chart = New Microsoft.Reporting.WinForms.ReportViewer
-        Me.AwEmployeesTableAdapter = New ReportSmartClient.AdventureWorksDatasetTableAdapters.AWEmployeesTableAdapter
+        Me.AwEmployeesTableAdapter = New ReportSmartClient1.AdventureWorksDatasetTableAdapters.AWEmployeesTableAdapter
         Me.PrinterPageSetupDialog = New System.Windows.Forms.PageSetupDialog
         Me.PrintDialog = New System.Windows.Forms.PrintDialog
         Me.PrintPreviewDialog = New System.Windows.Forms.PrintPreviewDialog
-        Me.NWEmployeesTableAdapter = New ReportSmartClient.NorthwindDataSetTableAdapters.NWEmployeesTableAdapter
-        Me.NwOrders1997TableAdapter = New ReportSmartClient.NorthwindDataSetTableAdapters.NWOrders1997TableAdapter
+        Me.NWEmployeesTableAdapter = New ReportSmartClient1.NorthwindDataSetTableAdapters.NWEmployeesTableAdapter
+        Me.NwOrders1997TableAdapter = New ReportSmartClient1.NorthwindDataSetTableAdapters.NWOrders1997TableAdapter
         CType(Me.AWEmployeesBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.AdventureWorksDataset, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NWEmployeesBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -284,8 +284,8 @@ Partial Class Reports
     Friend WithEvents pagAWEmployees As System.Windows.Forms.TabPage
     Friend WithEvents rvNWEmployees As Microsoft.Reporting.WinForms.ReportViewer
     Friend WithEvents rvAWEmployees As Microsoft.Reporting.WinForms.ReportViewer
-    Friend WithEvents AdventureWorksDataset As ReportSmartClient.AdventureWorksDataset
-    Friend WithEvents AwEmployeesTableAdapter As ReportSmartClient.AdventureWorksDatasetTableAdapters.AWEmployeesTableAdapter
+    Friend WithEvents AdventureWorksDataset As ReportSmartClient1.AdventureWorksDataset
+    Friend WithEvents AwEmployeesTableAdapter As ReportSmartClient1.AdventureWorksDatasetTableAdapters.AWEmployeesTableAdapter
     Friend WithEvents AWEmployeesBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents PrinterPageSetupDialog As System.Windows.Forms.PageSetupDialog
     Friend WithEvents PrintDialog As System.Windows.Forms.PrintDialog
@@ -293,9 +293,9 @@ Partial Class Reports
     Friend WithEvents pagNWOrdersLocal As System.Windows.Forms.TabPage
     Friend WithEvents rvNWOrders1997Local As Microsoft.Reporting.WinForms.ReportViewer
     Friend WithEvents NWEmployeesBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents NorthwindDataSet As ReportSmartClient.NorthwindDataSet
-    Friend WithEvents NWEmployeesTableAdapter As ReportSmartClient.NorthwindDataSetTableAdapters.NWEmployeesTableAdapter
-    Friend WithEvents NwOrders1997TableAdapter As ReportSmartClient.NorthwindDataSetTableAdapters.NWOrders1997TableAdapter
+    Friend WithEvents NorthwindDataSet As ReportSmartClient1.NorthwindDataSet
+    Friend WithEvents NWEmployeesTableAdapter As ReportSmartClient1.NorthwindDataSetTableAdapters.NWEmployeesTableAdapter
+    Friend WithEvents NwOrders1997TableAdapter As ReportSmartClient1.NorthwindDataSetTableAdapters.NWOrders1997TableAdapter
     Friend WithEvents NWOrders1997BindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents pagNWOrders1997Category As System.Windows.Forms.TabPage
     Friend WithEvents rvNWOrders1997Chart As Microsoft.Reporting.WinForms.ReportViewer
