@@ -44,9 +44,9 @@ Public Class Reports
         With Me.rvAWCategories
             Dim objDs As New DataSet
             Dim strPath As String = Application.StartupPath
-            ' Run from the build folder, "C:\App\bin\Debug" becomes "C:\App\", so the XML is read
-            ' from the project folder.
-            strPath = Replace(strPath, "bin\Debug", "")
+            ' Run from the build folder, "C:\App\bin\Debug" becomes "C:\App\" (under Mono, "/App/bin/Debug"
+            ' becomes "/App/"), so the XML is read from the project folder.
+            strPath = Replace(strPath, IO.Path.Combine("bin", "Debug"), "")
             objDs.ReadXml(strPath & "AWCategories.xml")
             ' "Sales" must match the data set name in AWCategories.rdlc. Only the XML's first
             ' table is used.

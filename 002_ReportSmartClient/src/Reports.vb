@@ -41,9 +41,9 @@ Public Class Reports
         With Me.rvAWCategories
             ' Load the report definition and its data from the project folder.
             Dim sales_by_category As New DataSet
-            ' Stripping bin\Debug makes a debug run read the report and XML from the project
-            ' folder. The replace is case-sensitive, so any other startup path stays as it is.
-            Dim path As String = Replace(Application.StartupPath, "bin\Debug", "")
+            ' Stripping bin\Debug (bin/Debug under Mono) makes a debug run read the report and XML from the
+            ' project folder. The replace is case-sensitive, so any other startup path stays as it is.
+            Dim path As String = Replace(Application.StartupPath, IO.Path.Combine("bin", "Debug"), "")
             .LocalReport.ReportPath = path & "AWCategories.rdlc"
             sales_by_category.ReadXml(path & "AWCategories.xml")
             ' The name Sales must match the dataset name inside AWCategories.rdlc. Tables(0) is
