@@ -8,4 +8,5 @@ dotnet build ReportSmartClient.slnx
 . stubs/standins.sh
 trap stop_standins EXIT
 start_standin SqlServer 1433
+start_standin ReportServer 80
 xvfb-run -a mono tests/bin/Debug/Tests.exe

@@ -115,6 +115,16 @@ Public Class ReportsTests
                                   Values(sales, "CategoryName", "SalesAmount"))
     End Sub
 
+    ' ReportSmartClient1's server tab shows nothing until its Refresh button asks the report server.
+    <Test>
+    Public Sub ServerReport_RefreshShowsThe1997ProductsFromTheReportServer()
+        Dim report As ReportViewer = Viewer(Open(GetType(ReportSmartClient1.Reports)), "rvNWOrders1997Remote")
+        Assert.IsFalse(Descendants(report).OfType(Of DataGridView)().Any())
+        Descendants(report).OfType(Of ToolStrip)().Single().Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Refresh").PerformClick()
+        CollectionAssert.AreEqual({"Aniseed Syrup 80 0", "Chai 410.4 72", "Chang 0 0", "Pavlova 0 0"},
+                                  Values(Shown(report), "ProductName", "Qtr1", "Qtr4"))
+    End Sub
+
     ' The employee of the department with no group yet breaks the dataset's non-null rule: it loads
     ' because the rules are off before the fill, and the fill fails with them on.
     <Test>

@@ -1,14 +1,15 @@
 ' Stand-in for the ReportViewer control (Microsoft.Reporting.WinForms), which no registry serves here.
 ' A plain renderer replacement, with only the members that the two programs call: it reads a report
-' definition (RDL), takes for each data set it declares the data source of the same name, and shows
-' the report's name and each data set's rows in a read-only grid, a column per field. Layout, charts,
-' paging, export and printing are not rebuilt; the toolbar's Print button only raises the Print event.
-' Remote processing is not done yet.
+' definition (RDL), takes for each data set it declares the data source of the same name (local mode)
+' or the rows that the report server sends (remote mode), and shows the report's name and each data
+' set's rows in a read-only grid, a column per field. Layout, charts, paging, export and printing are
+' not rebuilt; the toolbar's Print button only raises the Print event.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports System.Globalization
 Imports System.IO
+Imports System.Net
 Imports System.Reflection
 Imports System.Runtime.CompilerServices
 Imports System.Xml.Linq
@@ -155,6 +156,21 @@ Namespace Microsoft.Reporting.WinForms
 
         Public Property ReportServerUrl As New Uri("http://localhost/reportserver")
 
+        ''' <summary>The report's data sets, as the report server runs them.</summary>
+        Friend Function GetTables() As IEnumerable(Of DataTable)
+            Dim report As New DataSet()
+            Try
+                Using client As New WebClient()
+                    report.ReadXml(New StringReader(client.DownloadString(ReportServerUrl.ToString() & "?" & ReportPath)))
+                End Using
+            Catch ex As WebException When ex.Response IsNot Nothing
+                Using reader As New StreamReader(ex.Response.GetResponseStream())
+                    Throw New InvalidOperationException(reader.ReadToEnd(), ex)
+                End Using
+            End Try
+            Return report.Tables.Cast(Of DataTable)()
+        End Function
+
     End Class
 
     Public Class ReportViewer
@@ -188,7 +204,11 @@ Namespace Microsoft.Reporting.WinForms
         Public Sub RefreshReport()
             m_area.Controls.Clear()
             Try
-                Show(LocalReport.Title(), LocalReport.GetTables())
+                If ProcessingMode = ProcessingMode.Remote Then
+                    Show(ServerReport.DisplayName, ServerReport.GetTables())
+                Else
+                    Show(LocalReport.Title(), LocalReport.GetTables())
+                End If
             Catch ex As Exception
                 m_area.Controls.Clear()
                 m_area.Controls.Add(New Label With {.Text = ex.Message, .Dock = DockStyle.Fill})
