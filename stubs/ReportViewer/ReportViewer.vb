@@ -210,7 +210,6 @@ Namespace Microsoft.Reporting.WinForms
                     Show(LocalReport.Title(), LocalReport.GetTables())
                 End If
             Catch ex As Exception
-                m_area.Controls.Clear()
                 m_area.Controls.Add(New Label With {.Text = ex.Message, .Dock = DockStyle.Fill})
             End Try
         End Sub
