@@ -241,7 +241,9 @@ Namespace NorthwindDataSetTableAdapters
                 Me.Adapter.DeleteCommand.Parameters(8).Value = CType(Original_Extension,String)
             End If
             Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.DeleteCommand.Connection.State
-            Me.Adapter.DeleteCommand.Connection.Open
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.Adapter.DeleteCommand.Connection.Open
+            End If
             Try 
                 Dim returnValue As Integer = Me.Adapter.DeleteCommand.ExecuteNonQuery
                 Return returnValue
@@ -285,7 +287,9 @@ Namespace NorthwindDataSetTableAdapters
                 Me.Adapter.InsertCommand.Parameters(5).Value = CType(Extension,String)
             End If
             Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.InsertCommand.Connection.State
-            Me.Adapter.InsertCommand.Connection.Open
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.Adapter.InsertCommand.Connection.Open
+            End If
             Try 
                 Dim returnValue As Integer = Me.Adapter.InsertCommand.ExecuteNonQuery
                 Return returnValue
@@ -362,7 +366,9 @@ Namespace NorthwindDataSetTableAdapters
             End If
             Me.Adapter.UpdateCommand.Parameters(15).Value = CType(EmployeeID,Integer)
             Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
-            Me.Adapter.UpdateCommand.Connection.Open
+            If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                Me.Adapter.UpdateCommand.Connection.Open
+            End If
             Try 
                 Dim returnValue As Integer = Me.Adapter.UpdateCommand.ExecuteNonQuery
                 Return returnValue
