@@ -115,6 +115,28 @@ Public Class ReportsTests
                                   Values(sales, "CategoryName", "SalesAmount"))
     End Sub
 
+    ' Started from any folder but bin/Debug, as an installed copy is, both programs read the files beside
+    ' them: this runs the test above in a copy of the build folder that holds them.
+    <Test>
+    Public Sub AWSalesByCategory_ReadsTheFilesBesideAnInstalledCopy()
+        Dim build As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim installed As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+        Try
+            For Each file As String In IO.Directory.GetFiles(build).Concat(IO.Directory.GetFiles(IO.Path.Combine(build, "..", ".."), "AWCategories.*"))
+                IO.File.Copy(file, IO.Path.Combine(installed, IO.Path.GetFileName(file)))
+            Next
+            Dim start As New ProcessStartInfo("mono", """" & IO.Path.Combine(installed, "Tests.exe") & """ AWSalesByCategory_ShowsTheCategoriesOfTheXml") With {
+                .UseShellExecute = False, .RedirectStandardOutput = True}
+            Using run As Process = Process.Start(start)
+                Dim output As String = run.StandardOutput.ReadToEnd()
+                run.WaitForExit()
+                Assert.AreEqual(0, run.ExitCode, output)
+            End Using
+        Finally
+            IO.Directory.Delete(installed, True)
+        End Try
+    End Sub
+
     ' ReportSmartClient1's server tab shows nothing until its Refresh button asks the report server.
     <Test>
     Public Sub ServerReport_RefreshShowsThe1997ProductsFromTheReportServer()

@@ -47,7 +47,7 @@ Public Class Reports
             ' Run from the build folder, "C:\App\bin\Debug" becomes "C:\App\" (under Mono, "/App/bin/Debug"
             ' becomes "/App/"), so the XML is read from the project folder.
             strPath = Replace(strPath, IO.Path.Combine("bin", "Debug"), "")
-            objDs.ReadXml(strPath & "AWCategories.xml")
+            objDs.ReadXml(IO.Path.Combine(strPath, "AWCategories.xml"))
             ' "Sales" must match the data set name in AWCategories.rdlc. Only the XML's first
             ' table is used.
             .LocalReport.DataSources.Add(New Microsoft.Reporting.WinForms.ReportDataSource("Sales", objDs.Tables(0)))

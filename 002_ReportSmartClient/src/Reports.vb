@@ -44,8 +44,8 @@ Public Class Reports
             ' Stripping bin\Debug (bin/Debug under Mono) makes a debug run read the report and XML from the
             ' project folder. The replace is case-sensitive, so any other startup path stays as it is.
             Dim path As String = Replace(Application.StartupPath, IO.Path.Combine("bin", "Debug"), "")
-            .LocalReport.ReportPath = path & "AWCategories.rdlc"
-            sales_by_category.ReadXml(path & "AWCategories.xml")
+            .LocalReport.ReportPath = IO.Path.Combine(path, "AWCategories.rdlc")
+            sales_by_category.ReadXml(IO.Path.Combine(path, "AWCategories.xml"))
             ' The name Sales must match the dataset name inside AWCategories.rdlc. Tables(0) is
             ' the first table that ReadXml builds from the file.
             .LocalReport.DataSources.Add _
