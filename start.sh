@@ -7,9 +7,9 @@ root=$(cd "$(dirname "$0")" && pwd)
 . "$root/stubs/standins.sh"
 trap stop_standins EXIT
 case "$1" in
-    ReportSmartClient1) program=001_ReportSmartClient1/src/bin/Debug/ReportSmartClient1.exe
+    ReportSmartClient1) program=ReportSmartClient1/bin/Debug/ReportSmartClient1.exe
         start_standin ReportServer 80 ;;
-    ReportSmartClient) program=002_ReportSmartClient/src/bin/Debug/ReportSmartClient.exe ;;
+    ReportSmartClient) program=ReportSmartClient/bin/Debug/ReportSmartClient.exe ;;
     *) echo "usage: $0 ReportSmartClient1|ReportSmartClient" >&2; exit 2 ;;
 esac
 start_standin SqlServer 1433
