@@ -24,7 +24,7 @@ Partial Class Reports
         Dim ReportDataSource2 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource
         Dim ReportDataSource3 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource
         Dim ReportDataSource4 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource
-        Dim Reports1 As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Reports))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Reports))
         Me.AWEmployeesBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.AdventureWorksDataset = New ReportSmartClient1.AdventureWorksDataset
         Me.NWEmployeesBindingSource = New System.Windows.Forms.BindingSource(Me.components)
@@ -241,7 +241,7 @@ Partial Class Reports
         Me.PrintPreviewDialog.AutoScrollMinSize = New System.Drawing.Size(0, 0)
         Me.PrintPreviewDialog.ClientSize = New System.Drawing.Size(400, 300)
         Me.PrintPreviewDialog.Enabled = True
-        Me.PrintPreviewDialog.Icon = CType(Reports1.GetObject("PrintPreviewDialog.Icon"), System.Drawing.Icon)
+        Me.PrintPreviewDialog.Icon = CType(resources.GetObject("PrintPreviewDialog.Icon"), System.Drawing.Icon)
         Me.PrintPreviewDialog.Name = "PrintPreviewDialog"
         Me.PrintPreviewDialog.Visible = False
         '
