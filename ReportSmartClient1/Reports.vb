@@ -19,16 +19,12 @@ Public Class Reports
 
         Me.NwOrders1997TableAdapter.Fill(Me.NorthwindDataSet.NWOrders1997)
 
-        Dim report As Microsoft.Reporting.WinForms.LocalReport
-        Dim page As Microsoft.Reporting.WinForms.ReportPageSettings
         Dim bottomMargin, leftMargin, rightMargin, topMargin As Integer
 
         With Me.rvNWEmployees
             .RefreshReport()
-            report = .LocalReport
-            With report
-                page = .GetDefaultPageSettings()
-                With page
+            With .LocalReport
+                With .GetDefaultPageSettings()
                     bottomMargin = .Margins.Bottom
                     topMargin = .Margins.Top
                     leftMargin = .Margins.Left
